@@ -1,4 +1,4 @@
-Imports BelneLia.Visualisation.CommonShell
+Imports AspenTech.Visualisation.CommonShell
 Imports FlarenetFramework
 ''' <summary>
 ''' Event Arguments of Update Dynamic Status Event
@@ -18,7 +18,7 @@ Public Class UpdateDynamicStatusEvent
     ''' it. Each event in this file does the same.
     ''' </summary>
     Public Sub New()
-        Me.RoutingStrategy = CompositeEventRoutingStrategy.Bubbled
+        Me.RoutingStrategy = CompositeEventRoutingStrategy.Bubble
     End Sub
 End Class
 
@@ -36,7 +36,7 @@ End Class
 Public Class UpdateMessagesEvent
     Inherits RoutedCompositePresentationEvent(Of UpdateMessagesEventArgs)
     Public Sub New()
-        Me.RoutingStrategy = CompositeEventRoutingStrategy.Bubbled
+        Me.RoutingStrategy = CompositeEventRoutingStrategy.Bubble
     End Sub
 End Class
 ''' <summary>
@@ -91,7 +91,7 @@ End Class
 Public Class UpdateNavigationPaneNodeEvent
     Inherits RoutedCompositePresentationEvent(Of UpdateNavigationPaneNodeEventArgs)
     Public Sub New()
-        Me.RoutingStrategy = CompositeEventRoutingStrategy.Bubbled
+        Me.RoutingStrategy = CompositeEventRoutingStrategy.Bubble
     End Sub
 End Class
 
@@ -108,7 +108,7 @@ End Class
 Public Class DeletePipeNodesEvent
     Inherits RoutedCompositePresentationEvent(Of DeletePipeNodesEventArgs)
     Public Sub New()
-        Me.RoutingStrategy = CompositeEventRoutingStrategy.Bubbled
+        Me.RoutingStrategy = CompositeEventRoutingStrategy.Bubble
     End Sub
 End Class
 ''' <summary>
@@ -120,7 +120,7 @@ Public Class DeleteAllDataLoggerNodesEvent
     ''' The payload is a plain EventArgs, so this event carries no data beyond its own type.
     ''' </summary>
     Public Sub New()
-        Me.RoutingStrategy = CompositeEventRoutingStrategy.Bubbled
+        Me.RoutingStrategy = CompositeEventRoutingStrategy.Bubble
     End Sub
 
 End Class
@@ -130,7 +130,7 @@ End Class
 Public Class ExpendDataLoggerNodesEvent
     Inherits RoutedCompositePresentationEvent(Of EventArgs)
     Public Sub New()
-        Me.RoutingStrategy = CompositeEventRoutingStrategy.Bubbled
+        Me.RoutingStrategy = CompositeEventRoutingStrategy.Bubble
     End Sub
 
 End Class
@@ -143,7 +143,7 @@ Public Class SelectDataLoggerChildNodeEvent
     ''' The payload is a String, not an EventArgs type. That string is all a subscriber receives.
     ''' </summary>
     Public Sub New()
-        Me.RoutingStrategy = CompositeEventRoutingStrategy.Bubbled
+        Me.RoutingStrategy = CompositeEventRoutingStrategy.Bubble
     End Sub
 
 End Class
@@ -160,6 +160,6 @@ End Class
 Public Class DisablePipeNodesEvent
     Inherits RoutedCompositePresentationEvent(Of DisablePipeNodesEventArgs)
     Public Sub New()
-        Me.RoutingStrategy = CompositeEventRoutingStrategy.Bubbled
+        Me.RoutingStrategy = CompositeEventRoutingStrategy.Bubble
     End Sub
 End Class

@@ -18,10 +18,9 @@ Public Class PipeClassUpdatedEventArgs
   End Property
 
   ''' <summary>
-  ''' This property is Private, so subscribers can read only Nominal. The material is stored but
-  ''' not exposed.
+  ''' The material handed in at construction, readable by subscribers as Nominal is.
   ''' </summary>
-  Private ReadOnly Property Material As FlarenetFramework.Common.en_Material
+  Public ReadOnly Property Material As FlarenetFramework.Common.en_Material
     Get
       Return _Material
     End Get
