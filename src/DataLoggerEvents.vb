@@ -44,10 +44,7 @@ End Class
 ''' </summary>
 Public Class UpdateNavigationPaneNodeEventArgs
     Inherits EventArgs
-    ''' <summary>
-    ''' Backs PipeName. The field and property names differ.
-    ''' </summary>
-    Private m_Name As String
+    Private m_PipeName As String
     Private m_OldName As String
 
     ''' <summary>
@@ -57,10 +54,10 @@ Public Class UpdateNavigationPaneNodeEventArgs
     Private m_Operation As Common.en_NodeOperator
     Public Property PipeName() As String
         Get
-            Return m_Name
+            Return m_PipeName
         End Get
         Set(ByVal value As String)
-            m_Name = value
+            m_PipeName = value
         End Set
     End Property
 
