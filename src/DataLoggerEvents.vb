@@ -122,7 +122,7 @@ Public Class DeleteAllDataLoggerNodesEvent
 
 End Class
 ''' <summary>
-''' Event that expends the Data Logger Tree 
+''' Event that expands the Data Logger Tree 
 ''' </summary>
 Public Class ExpendDataLoggerNodesEvent
     Inherits RoutedCompositePresentationEvent(Of EventArgs)

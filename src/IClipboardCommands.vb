@@ -1,5 +1,5 @@
 ''' <summary>
-''' Interface used for copy/pest actions
+''' Interface used for copy/paste actions
 ''' </summary>
 Public Interface IClipboardCommands
 

@@ -23,7 +23,7 @@ End Class
 ''' Uses Bubble routing like the other events in the PFD group.
 ''' </summary>
 Public Class PFDDeleteSouceFromImportEvent
-    Inherits AspenTech.Visualisation.Commonshell.RoutedCompositePresentationEvent(Of PFDDeleteSouceFromImportEventArgs)
+    Inherits AspenTech.Visualisation.CommonShell.RoutedCompositePresentationEvent(Of PFDDeleteSouceFromImportEventArgs)
 
     Sub New()
         MyBase.RoutingStrategy = AspenTech.Visualisation.CommonShell.CompositeEventRoutingStrategy.Bubble
