@@ -37,7 +37,7 @@ Public Class JobTests
   End Function
 
   <Fact>
-  Public Sub J1_StandardPanesAreRequested()
+  Public Sub StandardPanesAreRequested()
     Dim aggregator As IEventAggregator = New EventAggregator()
     Dim shown As New List(Of String)
     aggregator.GetEvent(Of ShowScreenEvent)().Subscribe(Sub(e) shown.Add($"{e.ScreenFactoryKey} {e.PaneName} {e.InitialLocation} {e.InitialSize.Width}x{e.InitialSize.Height}"))
@@ -50,7 +50,7 @@ Public Class JobTests
   End Sub
 
   <Fact>
-  Public Sub J2_OneNodePerPipeInOrderOtherUnitOperationsSkipped()
+  Public Sub OneNodePerPipeInOrderOtherUnitOperationsSkipped()
     Dim currentCase As New FlarenetCase()
     currentCase.UnitOpManager.UnitOpertionObjects.Add(New Pipe With {.Name = "P-2"})
     currentCase.UnitOpManager.UnitOpertionObjects.Add(New Valve With {.Name = "V-1"})
@@ -59,12 +59,12 @@ Public Class JobTests
   End Sub
 
   <Fact>
-  Public Sub J2_EmptyCasePublishesNothing()
+  Public Sub EmptyCasePublishesNothing()
     Assert.Empty(PublishedNodes(New FlarenetCase()))
   End Sub
 
   <Fact>
-  Public Sub J3_ScreenSubjectsCarryWhatWasSet()
+  Public Sub ScreenSubjectsCarryWhatWasSet()
     Dim logger As New DataLoggerObject()
     Dim subject As New FlarenetScreenSubject(FlarenetNavigationGroupKeys.InputAndResultsGroup) With {.PipeName = "P-1", .MyDataLogger = logger}
     Assert.Equal(en_ScreenParent.PipeNetwork, subject.ScreenParent)
@@ -76,14 +76,14 @@ Public Class JobTests
   End Sub
 
   <Fact>
-  Public Sub J3_EveryScreenFactoryKeyIsDistinct()
+  Public Sub EveryScreenFactoryKeyIsDistinct()
     Dim keys = GetType(FlarenetScreenFactoryKeys).GetFields().Select(Function(f) CStr(f.GetValue(Nothing))).ToList()
     Assert.Equal(29, keys.Count)
     Assert.Equal(keys.Count, keys.Distinct().Count())
   End Sub
 
   <Fact>
-  Public Sub J4_PFDNotificationsReachSubscribers()
+  Public Sub PFDNotificationsReachSubscribers()
     RoundTrip(Of PFDPaletteButtonMouseDownEvent, PFDPaletteButtonMouseDownEventArgs)(New PFDPaletteButtonMouseDownEventArgs With {.DragItem = "Pipe"})
     RoundTrip(Of PFDAddSourceFromImportEvent, PFDAddSourceFromImportEventArgs)(New PFDAddSourceFromImportEventArgs With {.Name = "S-1", .DragDataType = GetType(Pipe)})
     RoundTrip(Of PFDDeleteSouceFromImportEvent, PFDDeleteSouceFromImportEventArgs)(New PFDDeleteSouceFromImportEventArgs With {.UO = New Pipe()})
@@ -93,7 +93,7 @@ Public Class JobTests
   End Sub
 
   <Fact>
-  Public Sub J5_DataLoggerAndDynamicsNotificationsReachSubscribers()
+  Public Sub DataLoggerAndDynamicsNotificationsReachSubscribers()
     RoundTrip(Of UpdateDynamicStatusEvent, UpdateDynamicStatusEventArgs)(New UpdateDynamicStatusEventArgs())
     RoundTrip(Of UpdateMessagesEvent, UpdateMessagesEventArgs)(New UpdateMessagesEventArgs())
     RoundTrip(Of UpdateNavigationPaneNodeEvent, UpdateNavigationPaneNodeEventArgs)(New UpdateNavigationPaneNodeEventArgs With {.PipeName = "P-2", .OldName = "P-1", .NodeOperation = en_NodeOperator.Rename})
@@ -121,7 +121,7 @@ Public Class JobTests
   End Sub
 
   <Fact>
-  Public Sub J5_TheTwoAddDataLoggerEventsStayApart()
+  Public Sub TheTwoAddDataLoggerEventsStayApart()
     Dim aggregator As IEventAggregator = New EventAggregator()
     Dim added As New List(Of AddDataLoggerChildNodeEventArgs)
     Dim loaded As New List(Of AddDataLoggerChildNodeEventArgs)
@@ -136,7 +136,7 @@ Public Class JobTests
   End Sub
 
   <Fact>
-  Public Sub J6_EditorAndNodeNotificationsReachSubscribers()
+  Public Sub EditorAndNodeNotificationsReachSubscribers()
     RoundTrip(Of NodeUpdatedFromEditorEvent, NodeUpdatedFromEditorEventArgs)(New NodeUpdatedFromEditorEventArgs With {.Operation = NodeEditOperation.Deleted, .Nodes = New List(Of UnitOperationBase) From {New Pipe()}})
     RoundTrip(Of NodeUpdatedFromGridOrManagerEvent, NodeUpdatedFromGridOrManagerEventArgs)(New NodeUpdatedFromGridOrManagerEventArgs With {.Nodes = New Pipe()})
     RoundTrip(Of UpdateDynamicSourceScreenEvent, EventArgs)(New EventArgs())
@@ -146,19 +146,19 @@ Public Class JobTests
   End Sub
 
   <Fact>
-  Public Sub J6_OnlyTheEditorAndDynamicTabEventsRouteDirect()
+  Public Sub OnlyTheEditorAndDynamicTabEventsRouteDirect()
     Dim routed = GetType(FlarenetPaneNames).Assembly.GetTypes().Where(
       Function(t) t.BaseType IsNot Nothing AndAlso t.BaseType.IsGenericType AndAlso t.BaseType.GetGenericTypeDefinition() Is GetType(RoutedCompositePresentationEvent(Of ))).ToList()
     Assert.Equal(43, routed.Count)
     For Each t In routed
       Dim expected = If(t Is GetType(ShowUnitOperationsEditorEvent) OrElse t Is GetType(ActiveTheDynamicTabEvent),
                         CompositeEventRoutingStrategy.Direct, CompositeEventRoutingStrategy.Bubble)
-      Assert.Equal($"{t.Name} {expected}", $"{t.Name} {CType(Activator.CreateInstance(t), Object).RoutingStrategy}")
+      Assert.Equal($"{t.Name} {expected}", $"{t.Name} {Activator.CreateInstance(t).RoutingStrategy}")
     Next
   End Sub
 
   <Fact>
-  Public Sub J7_DatabaseOptionsAndScenarioNotificationsReachSubscribers()
+  Public Sub DatabaseOptionsAndScenarioNotificationsReachSubscribers()
     Assert.Equal(FlarenetDataBase.Fittings, RoundTrip(Of DataBaseUpdatedEvent, DataBaseUpdatedEventArgs)(New DataBaseUpdatedEventArgs(FlarenetDataBase.Fittings)).DataBase)
     Assert.True(RoundTrip(Of EnableDatabaseNavigatorViewEvent, EnableDatabaseNavigatorViewEventArgs)(New EnableDatabaseNavigatorViewEventArgs(True)).Status)
     Dim pipeClass = RoundTrip(Of PipeClassUpdatedEvent, PipeClassUpdatedEventArgs)(New PipeClassUpdatedEventArgs("8""", en_Material.StainlessSteel))
